@@ -215,6 +215,48 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Rereads the save and shows the 19-byte unit entry chosen by ComboBox6 of the character
+    ''' chosen by ComboBox1, the read side of the unit write in Button2_Click.
+    ''' </summary>
+    Private Sub ComboBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
+        On Error Resume Next
+        Dim ko, os As Long
+
+        ' ComboBox1's handler leaves bak.IDX in hex_j, so the save is read again here.
+        File_read2(0, save_path)
+        ko = ComboBox6.SelectedIndex * 19
+        os = ComboBox1.SelectedIndex * 236
+
+        ' 0x7F is choice 28 of ComboBox7; any other byte is ComboBox7 index times 4 plus
+        ' ComboBox8 index.
+        If hex_j(NOC("34") + ko + os) = NOC("7F") Then
+            ComboBox7.SelectedIndex = 28
+        Else
+            ComboBox7.SelectedIndex = hex_j(NOC("34") + ko + os) \ 4
+            ComboBox8.SelectedIndex = hex_j(NOC("34") + ko + os) Mod 4
+        End If
+        ComboBox9.SelectedIndex = hex_j(NOC("35") + ko + os)
+        TextBox23.Text = hex_j(NOC("46") + ko + os)
+
+        ComboBox10.SelectedIndex = hex_j(NOC("36") + ko + os)
+        ComboBox11.SelectedIndex = hex_j(NOC("37") + ko + os)
+        ComboBox12.SelectedIndex = hex_j(NOC("38") + ko + os)
+        ComboBox13.SelectedIndex = hex_j(NOC("39") + ko + os)
+        ComboBox15.SelectedIndex = hex_j(NOC("3a") + ko + os)
+        ComboBox16.SelectedIndex = hex_j(NOC("3b") + ko + os)
+        ComboBox17.SelectedIndex = hex_j(NOC("3c") + ko + os)
+        ComboBox18.SelectedIndex = hex_j(NOC("3d") + ko + os)
+        TextBox24.Text = hex_j(NOC("3e") + ko + os)
+        TextBox25.Text = hex_j(NOC("3f") + ko + os)
+        TextBox26.Text = hex_j(NOC("40") + ko + os)
+        TextBox27.Text = hex_j(NOC("41") + ko + os)
+        TextBox28.Text = hex_j(NOC("42") + ko + os)
+        TextBox29.Text = hex_j(NOC("43") + ko + os)
+        TextBox30.Text = hex_j(NOC("44") + ko + os)
+        TextBox31.Text = hex_j(NOC("45") + ko + os)
+    End Sub
+
+    ''' <summary>
     ''' Rereads the save so every byte not edited here keeps its file value, patches the flag bit,
     ''' fields, grid and selected unit, and writes the whole save. It then copies the chosen bak.IDX
     ''' entries over the character's entries in the game index. There is no error handler here, so a
