@@ -256,6 +256,34 @@ Partial Public Class Form1
         player.Play()
     End Sub
 
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        On Error Resume Next
+        ' Restores what Button7 stored in Option.ini and sets the paths and the skin as it does.
+        If readfile.Boo_FileExist(publicre.app_path & "Option.ini") = True Then
+            TextBox12.Text = publicre.GetPrivateProfileString("SENGOKU MUSOU 2 TW", "Save_path", publicre.app_path & "Option.ini")
+            TextBox13.Text = publicre.GetPrivateProfileString("SENGOKU MUSOU 2 TW", "Game_path", publicre.app_path & "Option.ini")
+            CheckBox2.Checked = publicre.GetPrivateProfileString("SENGOKU MUSOU 2 TW", "Save_Auto", publicre.app_path & "Option.ini")
+            CheckBox11.Checked = publicre.GetPrivateProfileString("SENGOKU MUSOU 2 TW", "Skin", publicre.app_path & "Option.ini")
+            If CheckBox2.Checked = True Then
+                publicre.save_path = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\KOEI\" & "SENGOKU MUSOU 2 TW\Savedata\save.dat"
+            Else
+                publicre.save_path = TextBox12.Text
+            End If
+            publicre.game_path = TextBox13.Text
+            SkinUI1.Active = CheckBox11.Checked
+        End If
+        tietun.tietu_load()
+
+        ' The combos that store their SelectedIndex as a byte list 0 to 255.
+        Dim byte_items(255) As Object
+        For i As Integer = 0 To 255
+            byte_items(i) = CStr(i)
+        Next
+        For Each byte_combo As ComboBox In New ComboBox() {ComboBox9, ComboBox10, ComboBox11, ComboBox12, ComboBox13, ComboBox15, ComboBox16, ComboBox17, ComboBox18, ComboBox19, ComboBox20, ComboBox21, ComboBox22, ComboBox23, ComboBox24, ComboBox25, ComboBox26}
+            byte_combo.Items.AddRange(byte_items)
+        Next
+    End Sub
+
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         ' Only fills TextBox12, and Button7 is what makes the chosen file the active save path.
         OpenFileDialog1.Filter = "游戏存档(*.dat)|*.dat"
