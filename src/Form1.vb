@@ -168,7 +168,7 @@ Partial Public Class Form1
         Next i
 
         File_read2(0, game_path & "\linkdata\LINKDATA_BNS_TWN.IDX") '获得物品
-        ' Item entries are 128 bytes apart but shift by a further 32, 128 or 192 bytes from
+        ' Item entries are 128 bytes apart but shift by a further 64, 128 or 192 bytes from
         ' character 6, 12 and 23 on, and x3 stays 0 below 6; character 12 reads from 0x33F0 + 1536
         ' + 128 = 0x3A70.
         Select Case ComboBox1.SelectedIndex
@@ -177,7 +177,7 @@ Partial Public Class Form1
             Case Is >= 12
                 x3 = 128
             Case Is >= 6
-                x3 = 32
+                x3 = 64
         End Select
         bkxx(0) = hex_j(NOC("33f0") + (ComboBox1.SelectedIndex * 128) + x3)
         bkxx(1) = hex_j(NOC("33f1") + (ComboBox1.SelectedIndex * 128) + x3)
@@ -195,7 +195,7 @@ Partial Public Class Form1
                 Case Is >= 13
                     x4 = 128
                 Case Is >= 7
-                    x4 = 32
+                    x4 = 64
             End Select
             ejqc(0) = hex_j(i + x4)
             ejqc(1) = hex_j(i + 1 + x4)
