@@ -87,6 +87,16 @@ Partial Public Class Form1
         Else
             CheckBox3.Checked = False
         End If
+
+        ' The eight shared item bytes that Button6 writes back from these combos.
+        ComboBox19.SelectedIndex = readfile.hex_j(readfile.NOC("2e12"))
+        ComboBox20.SelectedIndex = readfile.hex_j(readfile.NOC("2e13"))
+        ComboBox21.SelectedIndex = readfile.hex_j(readfile.NOC("2e14"))
+        ComboBox22.SelectedIndex = readfile.hex_j(readfile.NOC("2e15"))
+        ComboBox23.SelectedIndex = readfile.hex_j(readfile.NOC("2e16"))
+        ComboBox24.SelectedIndex = readfile.hex_j(readfile.NOC("2e17"))
+        ComboBox25.SelectedIndex = readfile.hex_j(readfile.NOC("2e18"))
+        ComboBox26.SelectedIndex = readfile.hex_j(readfile.NOC("2e19"))
     End Sub
 
     Private Sub TextBox18_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox18.TextChanged
