@@ -11,6 +11,12 @@ Public Class StoryEditorTests
         Return game_idx
     End Function
 
+    Private Shared Sub AssertChosenEntries(ByVal form As Form1)
+        Assert.Equal(20, form.ComboBox2.SelectedIndex)
+        Assert.Equal(5, form.ComboBox3.SelectedIndex)
+        Assert.Equal(9, form.ComboBox5.SelectedIndex)
+    End Sub
+
     <Fact>
     Public Sub SelectingACharacterShowsItsRecordAndEntries()
         Dim save(SaveLength - 1) As Byte
@@ -40,9 +46,7 @@ Public Class StoryEditorTests
                 Next
             Next
             Assert.True(form.CheckBox1.Checked)
-            Assert.Equal(20, form.ComboBox2.SelectedIndex)
-            Assert.Equal(5, form.ComboBox3.SelectedIndex)
-            Assert.Equal(9, form.ComboBox5.SelectedIndex)
+            AssertChosenEntries(form)
         End Using
     End Sub
 
@@ -118,9 +122,7 @@ Public Class StoryEditorTests
 
             form.ComboBox1.SelectedIndex = 0
             form.ComboBox1.SelectedIndex = 8
-            Assert.Equal(20, form.ComboBox2.SelectedIndex)
-            Assert.Equal(5, form.ComboBox3.SelectedIndex)
-            Assert.Equal(9, form.ComboBox5.SelectedIndex)
+            AssertChosenEntries(form)
         End Using
     End Sub
 
