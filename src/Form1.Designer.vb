@@ -288,7 +288,7 @@ Partial Class Form1
         '
         Me.ClientSize = New System.Drawing.Size(624, 476)
         Me.Controls.Add(Me.TabControl1)
-        Me.Text = "战国无双2 PC版修改器"
+        Me.Text = "存档修改器"
         Me.TabControl1.ResumeLayout(False)
         Me.TabPage4.ResumeLayout(False)
         Me.TabPage5.ResumeLayout(False)
