@@ -108,6 +108,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        ' With no character chosen there is no record to write.
+        If ListBox2.SelectedIndex < 0 Then Exit Sub
         ' Re-reads the file before patching, so every byte this handler does not set keeps its
         ' value on disk.
         readfile.File_read2(CLng(0), publicre.save_path)

@@ -263,6 +263,8 @@ Partial Public Class Form1
     ''' field that fails conversion stops the method before anything is written.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' With no character chosen there is no record to write.
+        If ComboBox1.SelectedIndex < 0 Then Exit Sub
         File_read2(0, save_path)
         Dim j, x3, x4 As Integer, x5, x6 As String
         Dim i, ko, os As Long

@@ -39,6 +39,9 @@ Public Class StatsEditorTests
         Using form As Form1 = OpenForm()
             publicre.save_path = WriteSave(save)
             form.TabControl1.SelectedTab = form.TabPage5
+            form.Button6.PerformClick()
+            Assert.Equal(save, IO.File.ReadAllBytes(publicre.save_path))
+
             form.ListBox2.SelectedIndex = 9
             form.TextBox3.Text = "100"
             form.TextBox14.Text = "70000"

@@ -87,6 +87,9 @@ Public Class StoryEditorTests
         Using form As Form1 = OpenForm()
             publicre.save_path = WriteSave(New Byte(SaveLength - 1) {})
             publicre.game_path = game
+            form.Button2.PerformClick()
+            Assert.Equal(New Byte(SaveLength - 1) {}, IO.File.ReadAllBytes(publicre.save_path))
+
             form.ComboBox1.SelectedIndex = 8
             form.ComboBox6.SelectedIndex = 2
             form.TextBox1.Text = "70000"
