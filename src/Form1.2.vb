@@ -149,12 +149,11 @@ Partial Public Class Form1
         ' and only the first four are split into the two bytes.
         readfile.hex_j(readfile.NOC("1829") + newint) = readfile.NOC(Mid(Hex(Val(TextBox3.Text) - 1).PadLeft(4, CChar("0")), 1, 2))
         '--
-        readfile.hex_j(readfile.NOC("1824") + newint) = readfile.NOC(Mid(Hex(TextBox14.Text).PadLeft(8, CChar("0")), 7, 2))
-        ' TextBox14's text goes straight to Hex without Val, so it must convert to a number. The
-        ' eight padded digits are split into four bytes, with the lowest at 1824.
-        readfile.hex_j(readfile.NOC("1825") + newint) = readfile.NOC(Mid(Hex(TextBox14.Text).PadLeft(8, CChar("0")), 5, 2))
-        readfile.hex_j(readfile.NOC("1826") + newint) = readfile.NOC(Mid(Hex(TextBox14.Text).PadLeft(8, CChar("0")), 3, 2))
-        readfile.hex_j(readfile.NOC("1827") + newint) = readfile.NOC(Mid(Hex(TextBox14.Text).PadLeft(8, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("1824") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, CChar("0")), 7, 2))
+        ' The eight padded digits are split into four bytes, with the lowest at 1824.
+        readfile.hex_j(readfile.NOC("1825") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, CChar("0")), 5, 2))
+        readfile.hex_j(readfile.NOC("1826") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, CChar("0")), 3, 2))
+        readfile.hex_j(readfile.NOC("1827") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, CChar("0")), 1, 2))
 
         ' Each stat box follows the same pattern: Val, four hex digits, low pair at the even
         ' offset and high pair at the one after it.

@@ -298,44 +298,44 @@ Partial Public Class Form1
 
         ' Padding to eight hex digits fixes the slicing: 10000 gives "00002710", so 10 goes to
         ' 0x2C, 27 to 0x2D and 00 to both upper bytes.
-        hex_j(NOC("2c") + os) = NOC(Mid(Hex(TextBox1.Text).PadLeft(8, "0"), 7, 2))
-        hex_j(NOC("2d") + os) = NOC(Mid(Hex(TextBox1.Text).PadLeft(8, "0"), 5, 2))
-        hex_j(NOC("2e") + os) = NOC(Mid(Hex(TextBox1.Text).PadLeft(8, "0"), 3, 2))
-        hex_j(NOC("2f") + os) = NOC(Mid(Hex(TextBox1.Text).PadLeft(8, "0"), 1, 2))
+        hex_j(NOC("2c") + os) = NOC(Mid(Hex(Val(TextBox1.Text)).PadLeft(8, "0"), 7, 2))
+        hex_j(NOC("2d") + os) = NOC(Mid(Hex(Val(TextBox1.Text)).PadLeft(8, "0"), 5, 2))
+        hex_j(NOC("2e") + os) = NOC(Mid(Hex(Val(TextBox1.Text)).PadLeft(8, "0"), 3, 2))
+        hex_j(NOC("2f") + os) = NOC(Mid(Hex(Val(TextBox1.Text)).PadLeft(8, "0"), 1, 2))
 
 
         ' Mid takes digits 3-4 then 1-2 of the four-digit padded hex, so 300 gives "012C", with 2C
         ' at 12 and 01 at 13; values are taken as 0 to 65535.
-        hex_j(12 + os) = NOC(Mid(Hex(TextBox4.Text).PadLeft(4, "0"), 3, 2))
-        hex_j(13 + os) = NOC(Mid(Hex(TextBox4.Text).PadLeft(4, "0"), 1, 2))
+        hex_j(12 + os) = NOC(Mid(Hex(Val(TextBox4.Text)).PadLeft(4, "0"), 3, 2))
+        hex_j(13 + os) = NOC(Mid(Hex(Val(TextBox4.Text)).PadLeft(4, "0"), 1, 2))
 
 
-        hex_j(16 + os) = NOC(Mid(Hex(TextBox5.Text).PadLeft(4, "0"), 3, 2))
-        hex_j(17 + os) = NOC(Mid(Hex(TextBox5.Text).PadLeft(4, "0"), 1, 2))
+        hex_j(16 + os) = NOC(Mid(Hex(Val(TextBox5.Text)).PadLeft(4, "0"), 3, 2))
+        hex_j(17 + os) = NOC(Mid(Hex(Val(TextBox5.Text)).PadLeft(4, "0"), 1, 2))
 
 
-        hex_j(20 + os) = NOC(Mid(Hex(TextBox6.Text).PadLeft(4, "0"), 3, 2))
-        hex_j(21 + os) = NOC(Mid(Hex(TextBox6.Text).PadLeft(4, "0"), 1, 2))
+        hex_j(20 + os) = NOC(Mid(Hex(Val(TextBox6.Text)).PadLeft(4, "0"), 3, 2))
+        hex_j(21 + os) = NOC(Mid(Hex(Val(TextBox6.Text)).PadLeft(4, "0"), 1, 2))
 
 
-        hex_j(24 + os) = NOC(Mid(Hex(TextBox7.Text).PadLeft(4, "0"), 3, 2))
-        hex_j(25 + os) = NOC(Mid(Hex(TextBox7.Text).PadLeft(4, "0"), 1, 2))
+        hex_j(24 + os) = NOC(Mid(Hex(Val(TextBox7.Text)).PadLeft(4, "0"), 3, 2))
+        hex_j(25 + os) = NOC(Mid(Hex(Val(TextBox7.Text)).PadLeft(4, "0"), 1, 2))
 
 
-        hex_j(28 + os) = NOC(Mid(Hex(TextBox8.Text).PadLeft(4, "0"), 3, 2))
-        hex_j(29 + os) = NOC(Mid(Hex(TextBox8.Text).PadLeft(4, "0"), 1, 2))
+        hex_j(28 + os) = NOC(Mid(Hex(Val(TextBox8.Text)).PadLeft(4, "0"), 3, 2))
+        hex_j(29 + os) = NOC(Mid(Hex(Val(TextBox8.Text)).PadLeft(4, "0"), 1, 2))
 
 
-        hex_j(32 + os) = NOC(Mid(Hex(TextBox9.Text).PadLeft(4, "0"), 3, 2))
-        hex_j(33 + os) = NOC(Mid(Hex(TextBox9.Text).PadLeft(4, "0"), 1, 2))
+        hex_j(32 + os) = NOC(Mid(Hex(Val(TextBox9.Text)).PadLeft(4, "0"), 3, 2))
+        hex_j(33 + os) = NOC(Mid(Hex(Val(TextBox9.Text)).PadLeft(4, "0"), 1, 2))
 
 
-        hex_j(36 + os) = NOC(Mid(Hex(TextBox10.Text).PadLeft(4, "0"), 3, 2))
-        hex_j(37 + os) = NOC(Mid(Hex(TextBox10.Text).PadLeft(4, "0"), 1, 2))
+        hex_j(36 + os) = NOC(Mid(Hex(Val(TextBox10.Text)).PadLeft(4, "0"), 3, 2))
+        hex_j(37 + os) = NOC(Mid(Hex(Val(TextBox10.Text)).PadLeft(4, "0"), 1, 2))
 
 
-        hex_j(40 + os) = NOC(Mid(Hex(TextBox11.Text).PadLeft(4, "0"), 3, 2))
-        hex_j(41 + os) = NOC(Mid(Hex(TextBox11.Text).PadLeft(4, "0"), 1, 2))
+        hex_j(40 + os) = NOC(Mid(Hex(Val(TextBox11.Text)).PadLeft(4, "0"), 3, 2))
+        hex_j(41 + os) = NOC(Mid(Hex(Val(TextBox11.Text)).PadLeft(4, "0"), 1, 2))
 
 
         For j = 0 To 3
