@@ -213,9 +213,6 @@ Partial Public Class Form1
         ' Any failing statement is skipped, so the later settings and the sound still run after an
         ' error.
         On Error Resume Next
-        ' Takes effect before the game-path check, so an invalid game path still leaves the new
-        ' save path in memory.
-        publicre.save_path = TextBox12.Text
         Dim game_p_new As String
         ' Drops one trailing backslash so the marker path below has no doubled separator.
         If Mid(TextBox13.Text, Len(TextBox13.Text), 1) = "\" Then
@@ -234,6 +231,8 @@ Partial Public Class Form1
         Else
             publicre.game_path = TextBox13.Text
         End If
+        ' Takes effect only after the game-path check, so a rejected entry keeps the old save path.
+        publicre.save_path = TextBox12.Text
 
         ' All four settings go under one section of Option.ini in the application folder. The two
         ' check states are written as their Boolean text.
