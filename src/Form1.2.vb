@@ -314,9 +314,12 @@ Partial Public Class Form1
         ' Replaces the buffer with the embedded default save, so no edits from the form are
         ' included.
         readfile.hex_xie = My.Resources.save
-        ' Writes to the current save path, and because of On Error Resume Next the sound plays
-        ' even if this write fails.
+        ' Writes to the current save path; a failed write shows its error and plays no sound.
         readfile.File_Write2(0, UBound(readfile.hex_xie) + 1, publicre.save_path)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
         Dim player As New SoundPlayer()
         player.SoundLocation = publicre.app_path & "sound\click.wav"
         player.Play()
