@@ -359,7 +359,7 @@ Partial Public Class Form1
             hex_j(NOC("34") + ko + os) = ComboBox7.SelectedIndex * 4 + ComboBox8.SelectedIndex
         End If
         hex_j(NOC("35") + ko + os) = ComboBox9.SelectedIndex
-        hex_j(NOC("46") + ko + os) = TextBox23.Text
+        hex_j(NOC("46") + ko + os) = Val(TextBox23.Text)
 
         hex_j(NOC("36") + ko + os) = ComboBox10.SelectedIndex   '普通攻击
         hex_j(NOC("37") + ko + os) = ComboBox11.SelectedIndex   '普通攻击
@@ -369,14 +369,14 @@ Partial Public Class Form1
         hex_j(NOC("3b") + ko + os) = ComboBox16.SelectedIndex   '普通攻击
         hex_j(NOC("3c") + ko + os) = ComboBox17.SelectedIndex   '普通攻击
         hex_j(NOC("3d") + ko + os) = ComboBox18.SelectedIndex   '普通攻击
-        hex_j(NOC("3e") + ko + os) = TextBox24.Text '蓄力斩1
-        hex_j(NOC("3f") + ko + os) = TextBox25.Text  '蓄力斩2
-        hex_j(NOC("40") + ko + os) = TextBox26.Text  '蓄力斩3
-        hex_j(NOC("41") + ko + os) = TextBox27.Text  '蓄力斩4
-        hex_j(NOC("42") + ko + os) = TextBox28.Text  'Y技能1
-        hex_j(NOC("43") + ko + os) = TextBox29.Text  'Y技能2
-        hex_j(NOC("44") + ko + os) = TextBox30.Text  'Y技能3
-        hex_j(NOC("45") + ko + os) = TextBox31.Text  'Y技能4
+        hex_j(NOC("3e") + ko + os) = Val(TextBox24.Text) '蓄力斩1
+        hex_j(NOC("3f") + ko + os) = Val(TextBox25.Text)  '蓄力斩2
+        hex_j(NOC("40") + ko + os) = Val(TextBox26.Text)  '蓄力斩3
+        hex_j(NOC("41") + ko + os) = Val(TextBox27.Text)  '蓄力斩4
+        hex_j(NOC("42") + ko + os) = Val(TextBox28.Text)  'Y技能1
+        hex_j(NOC("43") + ko + os) = Val(TextBox29.Text)  'Y技能2
+        hex_j(NOC("44") + ko + os) = Val(TextBox30.Text)  'Y技能3
+        hex_j(NOC("45") + ko + os) = Val(TextBox31.Text)  'Y技能4
 
         ' The range 0 to UBound is passed, so the full save goes back to disk; hex_xie is set from
         ' hex_j before every write.
