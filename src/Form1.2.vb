@@ -56,8 +56,14 @@ Partial Public Class Form1
         l_new = (ListBox2.SelectedIndex) * 44
 
         ' Reloads the whole file on every selection, so the boxes show what is on disk and not
-        ' edits that Button6 has not saved.
+        ' edits that Button6 has not saved. A save that cannot be read shows its error instead.
+        On Error Resume Next
         readfile.File_read2(CLng(0), publicre.save_path)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+        On Error GoTo 0
 
         '--
         TextBox3.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1829") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1828") + l_new)).PadLeft(2, CChar("0"))) + 1
@@ -111,8 +117,14 @@ Partial Public Class Form1
         ' With no character chosen there is no record to write.
         If ListBox2.SelectedIndex < 0 Then Exit Sub
         ' Re-reads the file before patching, so every byte this handler does not set keeps its
-        ' value on disk.
+        ' value on disk. A save that cannot be read shows its error, and nothing is written.
+        On Error Resume Next
         readfile.File_read2(CLng(0), publicre.save_path)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+        On Error GoTo 0
         ' The same 44-byte stride as the read path, so writes land in the record that is shown.
         Dim newint As Integer = ListBox2.SelectedIndex * 44
 

@@ -259,13 +259,20 @@ Partial Public Class Form1
     ''' <summary>
     ''' Rereads the save so every byte not edited here keeps its file value, patches the flag bit,
     ''' fields, grid and selected unit, and writes the whole save. It then copies the chosen bak.IDX
-    ''' entries over the character's entries in the game index. There is no error handler here, so a
-    ''' field that fails conversion stops the method before anything is written.
+    ''' entries over the character's entries in the game index. A save that cannot be read shows its
+    ''' error. Past that read there is no error handler, so a field that fails conversion stops the
+    ''' method before anything is written.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' With no character chosen there is no record to write.
         If ComboBox1.SelectedIndex < 0 Then Exit Sub
+        On Error Resume Next
         File_read2(0, save_path)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+        On Error GoTo 0
         Dim j, x3, x4 As Integer, x5, x6 As String
         Dim i, ko, os As Long
         Dim re As System.Media.SoundPlayer

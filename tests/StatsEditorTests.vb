@@ -62,6 +62,17 @@ Public Class StatsEditorTests
     End Sub
 
     <Fact>
+    Public Sub AMissingSaveShowsItsErrorAndIsNotWritten()
+        Using form As Form1 = OpenForm()
+            publicre.save_path = IO.Path.Combine(NewFolder(), "save.dat")
+            form.TabControl1.SelectedTab = form.TabPage5
+            Assert.True(ShowsMessage(Sub() form.ListBox2.SelectedIndex = 9))
+            Assert.True(ShowsMessage(Sub() form.Button6.PerformClick()))
+            Assert.False(IO.File.Exists(publicre.save_path))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DefaultSaveIsWrittenToTheSavePath()
         Using form As Form1 = OpenForm()
             publicre.save_path = WriteSave(New Byte() {1, 2, 3})

@@ -130,6 +130,17 @@ Public Class StoryEditorTests
     End Sub
 
     <Fact>
+    Public Sub AMissingSaveShowsItsErrorAndIsNotWritten()
+        Using form As Form1 = OpenForm()
+            publicre.save_path = IO.Path.Combine(NewFolder(), "save.dat")
+            publicre.game_path = NewGame(TestFiles.Bak())
+            form.ComboBox1.SelectedIndex = 8
+            Assert.True(ShowsMessage(Sub() form.Button2.PerformClick()))
+            Assert.False(IO.File.Exists(publicre.save_path))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NumberRules()
         Assert.Equal(16.0, readfile.NOC("10"))
         Assert.Equal(255.0, readfile.NOC("FF"))

@@ -40,6 +40,25 @@ Module TestFiles
         Return form
     End Function
 
+    ''' <summary>Runs a step and closes the message box that it shows; False when it shows none.</summary>
+    Function ShowsMessage(ByVal step_run As Action) As Boolean
+        Dim shown As Boolean
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       For Each open_form As Form In Application.OpenForms
+                                           If Not TypeOf open_form Is Form1 Then
+                                               shown = True
+                                               open_form.Close()
+                                               Exit For
+                                           End If
+                                       Next
+                                   End Sub
+            timer.Start()
+            step_run()
+        End Using
+        Return shown
+    End Function
+
     ''' <summary>Asserts the checksum that check_save stores: the sum of bytes 0 to 0x22E93.</summary>
     Sub AssertChecksum(ByVal save() As Byte)
         Dim sum As Long
