@@ -41,6 +41,20 @@ Partial Public Class Form1
     Friend WithEvents ComboBox21 As System.Windows.Forms.ComboBox
     Friend WithEvents CheckBox11 As System.Windows.Forms.CheckBox
 
+    ''' <summary>
+    ''' Reads the save into readfile.hex_j. A save that cannot be read shows its error and gives
+    ''' False.
+    ''' </summary>
+    Private Function Save_read() As Boolean
+        On Error Resume Next
+        readfile.File_read2(CLng(0), publicre.save_path)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.OkOnly)
+            Return False
+        End If
+        Return True
+    End Function
+
     '-------------------------------------------------------
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
 
@@ -56,14 +70,8 @@ Partial Public Class Form1
         l_new = (ListBox2.SelectedIndex) * 44
 
         ' Reloads the whole file on every selection, so the boxes show what is on disk and not
-        ' edits that Button6 has not saved. A save that cannot be read shows its error instead.
-        On Error Resume Next
-        readfile.File_read2(CLng(0), publicre.save_path)
-        If Err.Number <> 0 Then
-            MsgBox(Err.Description, MsgBoxStyle.OkOnly)
-            Exit Sub
-        End If
-        On Error GoTo 0
+        ' edits that Button6 has not saved.
+        If Not Save_read() Then Exit Sub
 
         '--
         TextBox3.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1829") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1828") + l_new)).PadLeft(2, CChar("0"))) + 1
@@ -117,14 +125,8 @@ Partial Public Class Form1
         ' With no character chosen there is no record to write.
         If ListBox2.SelectedIndex < 0 Then Exit Sub
         ' Re-reads the file before patching, so every byte this handler does not set keeps its
-        ' value on disk. A save that cannot be read shows its error, and nothing is written.
-        On Error Resume Next
-        readfile.File_read2(CLng(0), publicre.save_path)
-        If Err.Number <> 0 Then
-            MsgBox(Err.Description, MsgBoxStyle.OkOnly)
-            Exit Sub
-        End If
-        On Error GoTo 0
+        ' value on disk. A save that cannot be read is not written.
+        If Not Save_read() Then Exit Sub
         ' The same 44-byte stride as the read path, so writes land in the record that is shown.
         Dim newint As Integer = ListBox2.SelectedIndex * 44
 

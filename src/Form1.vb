@@ -266,13 +266,7 @@ Partial Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' With no character chosen there is no record to write.
         If ComboBox1.SelectedIndex < 0 Then Exit Sub
-        On Error Resume Next
-        File_read2(0, save_path)
-        If Err.Number <> 0 Then
-            MsgBox(Err.Description, MsgBoxStyle.OkOnly)
-            Exit Sub
-        End If
-        On Error GoTo 0
+        If Not Save_read() Then Exit Sub
         Dim j, x3, x4 As Integer, x5, x6 As String
         Dim i, ko, os As Long
         Dim re As System.Media.SoundPlayer

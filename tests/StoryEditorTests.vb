@@ -133,7 +133,6 @@ Public Class StoryEditorTests
     Public Sub AMissingSaveShowsItsErrorAndIsNotWritten()
         Using form As Form1 = OpenForm()
             publicre.save_path = IO.Path.Combine(NewFolder(), "save.dat")
-            publicre.game_path = NewGame(TestFiles.Bak())
             form.ComboBox1.SelectedIndex = 8
             Assert.True(ShowsMessage(Sub() form.Button2.PerformClick()))
             Assert.False(IO.File.Exists(publicre.save_path))
