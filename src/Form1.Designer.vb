@@ -15,7 +15,7 @@ Partial Class Form1
 
     ''' <summary>
     ''' One tab control with three pages: the story editor of Form1.vb, the stats editor of
-    ''' Form1.2.vb and the settings.
+    ''' Form1.StatsAndSettings.vb and the settings.
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
