@@ -1,7 +1,5 @@
 Imports System.Media
-Imports Microsoft.Win32
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Edits one character at a time in a binary save held in the readfile.hex_j buffer. Selecting

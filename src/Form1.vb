@@ -1,5 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' TextBox4 to TextBox11 show two-byte values from the selected character's record. TextBox1
