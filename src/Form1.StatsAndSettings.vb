@@ -45,7 +45,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Function Save_read() As Boolean
         On Error Resume Next
-        readfile.File_read2(CLng(0), publicre.save_path)
+        readfile.File_read2(0, publicre.save_path)
         If Err.Number <> 0 Then
             MsgBox(Err.Description, MsgBoxStyle.OkOnly)
             Return False
@@ -58,7 +58,7 @@ Partial Public Class Form1
 
         ' Builds the portrait resource name from the 1-based index padded to two digits: index 0
         ' gives "h01" and index 11 gives "h12".
-        PictureBox1.Image = My.Resources.ResourceManager.GetObject("h" & CStr(ListBox2.SelectedIndex + 1).PadLeft(2, CChar("0")))
+        PictureBox1.Image = My.Resources.ResourceManager.GetObject("h" & CStr(ListBox2.SelectedIndex + 1).PadLeft(2, "0"))
 
         '----
         Dim l_new As Integer
@@ -72,26 +72,26 @@ Partial Public Class Form1
         If Not Save_read() Then Exit Sub
 
         '--
-        TextBox3.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1829") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1828") + l_new)).PadLeft(2, CChar("0"))) + 1
+        TextBox3.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1829") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1828") + l_new)).PadLeft(2, "0")) + 1
         ' Multi-byte fields are rebuilt with the higher address first, so the byte at the lower
         ' address is least significant. The level pair 1828/1829 is shown plus one, and this
         ' four-byte field joins 1824 to 1827 the same way.
-        TextBox14.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1827") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1826") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1825") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1824") + l_new)).PadLeft(2, CChar("0")))
+        TextBox14.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1827") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1826") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1825") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1824") + l_new)).PadLeft(2, "0"))
 
         ' The eight two-byte stat fields start four bytes apart, from 1804 to 1820, and each is
         ' shown as high byte then low byte.
-        TextBox15.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1805") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1804") + l_new)).PadLeft(2, CChar("0")))
-        TextBox16.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1809") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1808") + l_new)).PadLeft(2, CChar("0")))
-        TextBox17.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("180d") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("180c") + l_new)).PadLeft(2, CChar("0")))
-        TextBox18.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1811") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1810") + l_new)).PadLeft(2, CChar("0")))
-        TextBox19.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1815") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1814") + l_new)).PadLeft(2, CChar("0")))
-        TextBox20.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1819") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1818") + l_new)).PadLeft(2, CChar("0")))
+        TextBox15.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1805") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1804") + l_new)).PadLeft(2, "0"))
+        TextBox16.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1809") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1808") + l_new)).PadLeft(2, "0"))
+        TextBox17.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("180d") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("180c") + l_new)).PadLeft(2, "0"))
+        TextBox18.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1811") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1810") + l_new)).PadLeft(2, "0"))
+        TextBox19.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1815") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1814") + l_new)).PadLeft(2, "0"))
+        TextBox20.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1819") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1818") + l_new)).PadLeft(2, "0"))
 
-        TextBox21.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("181d") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("181c") + l_new)).PadLeft(2, CChar("0")))
-        TextBox22.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1821") + l_new)).PadLeft(2, CChar("0")) + Hex(readfile.hex_j(readfile.NOC("1820") + l_new)).PadLeft(2, CChar("0")))
+        TextBox21.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("181d") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("181c") + l_new)).PadLeft(2, "0"))
+        TextBox22.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1821") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1820") + l_new)).PadLeft(2, "0"))
 
         '-----
-        Dim str5 As String = (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6")))).PadLeft(8, CChar("0"))
+        Dim str5 As String = (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6")))).PadLeft(8, "0")
         ' str5 puts byte 2dfc first and 2df6 last, so character 0 maps to position 56, the lowest
         ' bit of 2df6. Character 9 maps to position 47, bit 1 of 2df7.
         If Mid(str5, 56 - ListBox2.SelectedIndex, 1) = "1" Then
@@ -135,7 +135,7 @@ Partial Public Class Form1
             checking = "0"
         End If
 
-        Dim str5 As String = (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7")))).PadLeft(8, CChar("0")) + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6")))).PadLeft(8, CChar("0"))
+        Dim str5 As String = (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6")))).PadLeft(8, "0")
         ' After reversing, character n's bit sits at 1-based position n+1. The splice keeps n
         ' characters, inserts the flag and keeps the 55-n that follow, so the length stays 56.
         str5 = StrReverse(str5)
@@ -155,46 +155,46 @@ Partial Public Class Form1
         '--------------------------------------------------------------------------------
         '任务
         '--
-        readfile.hex_j(readfile.NOC("1828") + newint) = readfile.NOC(Mid(Hex(Val(TextBox3.Text) - 1).PadLeft(4, CChar("0")), 3, 2))
+        readfile.hex_j(readfile.NOC("1828") + newint) = readfile.NOC(Mid(Hex(Val(TextBox3.Text) - 1).PadLeft(4, "0"), 3, 2))
         ' Stores the shown level minus one. For 100, 99 becomes "0063", which gives low byte "63"
         ' at 1828 and high byte "00" at 1829. A value above 65535 gives more than four hex digits,
         ' and only the first four are split into the two bytes.
-        readfile.hex_j(readfile.NOC("1829") + newint) = readfile.NOC(Mid(Hex(Val(TextBox3.Text) - 1).PadLeft(4, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("1829") + newint) = readfile.NOC(Mid(Hex(Val(TextBox3.Text) - 1).PadLeft(4, "0"), 1, 2))
         '--
-        readfile.hex_j(readfile.NOC("1824") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, CChar("0")), 7, 2))
+        readfile.hex_j(readfile.NOC("1824") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 7, 2))
         ' The eight padded digits are split into four bytes, with the lowest at 1824.
-        readfile.hex_j(readfile.NOC("1825") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, CChar("0")), 5, 2))
-        readfile.hex_j(readfile.NOC("1826") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, CChar("0")), 3, 2))
-        readfile.hex_j(readfile.NOC("1827") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("1825") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 5, 2))
+        readfile.hex_j(readfile.NOC("1826") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1827") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 1, 2))
 
         ' Each stat box follows the same pattern: Val, four hex digits, low pair at the even
         ' offset and high pair at the one after it.
-        readfile.hex_j(readfile.NOC("1804") + newint) = readfile.NOC(Mid(Hex(Val(TextBox15.Text)).PadLeft(4, CChar("0")), 3, 2))
-        readfile.hex_j(readfile.NOC("1805") + newint) = readfile.NOC(Mid(Hex(Val(TextBox15.Text)).PadLeft(4, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("1804") + newint) = readfile.NOC(Mid(Hex(Val(TextBox15.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1805") + newint) = readfile.NOC(Mid(Hex(Val(TextBox15.Text)).PadLeft(4, "0"), 1, 2))
         '-------------------------------------------------------------------------------------------
         '属性加点
 
-        readfile.hex_j(readfile.NOC("1808") + newint) = readfile.NOC(Mid(Hex(Val(TextBox16.Text)).PadLeft(4, CChar("0")), 3, 2))
+        readfile.hex_j(readfile.NOC("1808") + newint) = readfile.NOC(Mid(Hex(Val(TextBox16.Text)).PadLeft(4, "0"), 3, 2))
         ' The same two-byte split as TextBox15, with each field four bytes after the previous one.
-        readfile.hex_j(readfile.NOC("1809") + newint) = readfile.NOC(Mid(Hex(Val(TextBox16.Text)).PadLeft(4, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("1809") + newint) = readfile.NOC(Mid(Hex(Val(TextBox16.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("180c") + newint) = readfile.NOC(Mid(Hex(Val(TextBox17.Text)).PadLeft(4, CChar("0")), 3, 2))
-        readfile.hex_j(readfile.NOC("180d") + newint) = readfile.NOC(Mid(Hex(Val(TextBox17.Text)).PadLeft(4, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("180c") + newint) = readfile.NOC(Mid(Hex(Val(TextBox17.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("180d") + newint) = readfile.NOC(Mid(Hex(Val(TextBox17.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("1810") + newint) = readfile.NOC(Mid(Hex(Val(TextBox18.Text)).PadLeft(4, CChar("0")), 3, 2))
-        readfile.hex_j(readfile.NOC("1811") + newint) = readfile.NOC(Mid(Hex(Val(TextBox18.Text)).PadLeft(4, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("1810") + newint) = readfile.NOC(Mid(Hex(Val(TextBox18.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1811") + newint) = readfile.NOC(Mid(Hex(Val(TextBox18.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("1814") + newint) = readfile.NOC(Mid(Hex(Val(TextBox19.Text)).PadLeft(4, CChar("0")), 3, 2))
-        readfile.hex_j(readfile.NOC("1815") + newint) = readfile.NOC(Mid(Hex(Val(TextBox19.Text)).PadLeft(4, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("1814") + newint) = readfile.NOC(Mid(Hex(Val(TextBox19.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1815") + newint) = readfile.NOC(Mid(Hex(Val(TextBox19.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("1818") + newint) = readfile.NOC(Mid(Hex(Val(TextBox20.Text)).PadLeft(4, CChar("0")), 3, 2))
-        readfile.hex_j(readfile.NOC("1819") + newint) = readfile.NOC(Mid(Hex(Val(TextBox20.Text)).PadLeft(4, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("1818") + newint) = readfile.NOC(Mid(Hex(Val(TextBox20.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1819") + newint) = readfile.NOC(Mid(Hex(Val(TextBox20.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("181c") + newint) = readfile.NOC(Mid(Hex(Val(TextBox21.Text)).PadLeft(4, CChar("0")), 3, 2))
-        readfile.hex_j(readfile.NOC("181d") + newint) = readfile.NOC(Mid(Hex(Val(TextBox21.Text)).PadLeft(4, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("181c") + newint) = readfile.NOC(Mid(Hex(Val(TextBox21.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("181d") + newint) = readfile.NOC(Mid(Hex(Val(TextBox21.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("1820") + newint) = readfile.NOC(Mid(Hex(Val(TextBox22.Text)).PadLeft(4, CChar("0")), 3, 2))
-        readfile.hex_j(readfile.NOC("1821") + newint) = readfile.NOC(Mid(Hex(Val(TextBox22.Text)).PadLeft(4, CChar("0")), 1, 2))
+        readfile.hex_j(readfile.NOC("1820") + newint) = readfile.NOC(Mid(Hex(Val(TextBox22.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1821") + newint) = readfile.NOC(Mid(Hex(Val(TextBox22.Text)).PadLeft(4, "0"), 1, 2))
         '-------------------------------------------------------------------------------------------
 
         readfile.hex_j(readfile.NOC("2e12")) = ComboBox19.SelectedIndex

@@ -98,7 +98,7 @@ Module readfile
 
             If Mid(number, length - value + 1, 1) = "f" Then Trans = 15
 
-            NOC = Val(NOC) + Trans * (16 ^ (value - 1))
+            NOC = NOC + Trans * (16 ^ (value - 1))
         Next
     End Function
     ''' <summary>
@@ -118,10 +118,10 @@ Module readfile
         ' Takes hex pairs from the right end of the zero-padded string, so the low byte comes
         ' first; for example, a sum of &H1A2B3 becomes "0001A2B3", which is written as B3 A2 01
         ' 00.
-        hex_xie(0) = Val(NOC(Mid(Hex(sum).PadLeft(8, "0"), 7, 2)))
-        hex_xie(1) = Val(NOC(Mid(Hex(sum).PadLeft(8, "0"), 5, 2)))
-        hex_xie(2) = Val(NOC(Mid(Hex(sum).PadLeft(8, "0"), 3, 2)))
-        hex_xie(3) = Val(NOC(Mid(Hex(sum).PadLeft(8, "0"), 1, 2)))
+        hex_xie(0) = NOC(Mid(Hex(sum).PadLeft(8, "0"), 7, 2))
+        hex_xie(1) = NOC(Mid(Hex(sum).PadLeft(8, "0"), 5, 2))
+        hex_xie(2) = NOC(Mid(Hex(sum).PadLeft(8, "0"), 3, 2))
+        hex_xie(3) = NOC(Mid(Hex(sum).PadLeft(8, "0"), 1, 2))
 
         Call File_Write(&H22E94, &H4, publicre.save_path)
     End Function
