@@ -7,18 +7,14 @@ Module readfile
     Public hex_j() As Byte '16进制数组
     Public hex_xie() As Byte
     Function Boo_FileExist(ByVal Str_File As String) As Boolean
-        Dim b As Boolean = File.Exists(Str_File)
-        Return b
-
+        Return File.Exists(Str_File)
     End Function
     '-------------------读取游戏里---------------
     Public Sub File_read(ByVal hex_star As Long, ByVal hex_end As Long, ByVal filepath As String)
         Dim fstream As New FileStream(filepath, FileMode.Open)
 
-        Dim binaryWriter As New BinaryWriter(fstream)
         Dim binaryReader As New BinaryReader(fstream)
         binaryReader.BaseStream.Seek(hex_star, SeekOrigin.Begin)
-        ReDim hex_j(hex_end)
         hex_j = binaryReader.ReadBytes(hex_end + 1) '从指定的开始地点，读取指定的字节数
 
         binaryReader.Close()
@@ -31,7 +27,6 @@ Module readfile
     Public Sub File_read2(ByVal hex_star As Long, ByVal filepath As String)
         Dim fstream As New FileStream(filepath, FileMode.Open)
 
-        Dim binaryWriter As New BinaryWriter(fstream)
         Dim binaryReader As New BinaryReader(fstream)
         binaryReader.BaseStream.Seek(hex_star, SeekOrigin.Begin)
         hex_j = binaryReader.ReadBytes(binaryReader.BaseStream.Length) '从指定的开始地点，读取指定的字节数
@@ -51,8 +46,7 @@ Module readfile
     Public Sub File_Write2(ByVal hex_star As Long, ByVal hex_end As Long, ByVal output_path As String)
         ' File.Create empties the file or makes a new one, so the output holds only what is
         ' written after it.
-        Dim myfile As System.IO.FileStream = System.IO.File.Create(output_path)
-        myfile.Close()
+        File.Create(output_path).Close()
         Dim fstream2 As New FileStream(output_path, FileMode.Open)
         Dim binaryWriter2 As New BinaryWriter(fstream2)
         binaryWriter2.BaseStream.Seek(hex_star, SeekOrigin.Begin) '定位文件指针到指定的偏移量
