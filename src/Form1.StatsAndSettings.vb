@@ -65,7 +65,7 @@ Partial Public Class Form1
 
         ' Each character's record is 44 bytes past the previous one, so index 2 adds 88 to every
         ' base offset below.
-        l_new = (ListBox2.SelectedIndex) * 44
+        l_new = ListBox2.SelectedIndex * 44
 
         ' Reloads the whole file on every selection, so the boxes show what is on disk and not
         ' edits that Button6 has not saved.
@@ -91,7 +91,7 @@ Partial Public Class Form1
         TextBox22.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1821") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1820") + l_new)).PadLeft(2, "0"))
 
         '-----
-        Dim str5 As String = (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6")))).PadLeft(8, "0")
+        Dim str5 As String = readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6"))).PadLeft(8, "0")
         ' str5 puts byte 2dfc first and 2df6 last, so character 0 maps to position 56, the lowest
         ' bit of 2df6. Character 9 maps to position 47, bit 1 of 2df7.
         If Mid(str5, 56 - ListBox2.SelectedIndex, 1) = "1" Then
@@ -135,7 +135,7 @@ Partial Public Class Form1
             checking = "0"
         End If
 
-        Dim str5 As String = (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7")))).PadLeft(8, "0") + (readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6")))).PadLeft(8, "0")
+        Dim str5 As String = readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6"))).PadLeft(8, "0")
         ' After reversing, character n's bit sits at 1-based position n+1. The splice keeps n
         ' characters, inserts the flag and keeps the 55-n that follow, so the length stays 56.
         str5 = StrReverse(str5)

@@ -76,7 +76,7 @@ Partial Public Class Form1
 
         ' The same low-byte-first assembly runs over four bytes 0x2C to 0x2F, so bytes 10 27 00 00
         ' give "00002710".
-        TextBox1.Text = NOC(Hex(hex_j((NOC("2f") + os))).PadLeft(2, "0") & Hex(hex_j((NOC("2e") + os))).PadLeft(2, "0") & Hex(hex_j((NOC("2d") + os))).PadLeft(2, "0") & Hex(hex_j((NOC("2c") + os))).PadLeft(2, "0"))
+        TextBox1.Text = NOC(Hex(hex_j(NOC("2f") + os)).PadLeft(2, "0") & Hex(hex_j(NOC("2e") + os)).PadLeft(2, "0") & Hex(hex_j(NOC("2d") + os)).PadLeft(2, "0") & Hex(hex_j(NOC("2c") + os)).PadLeft(2, "0"))
 
 
         ' These eight fields use only the low two bytes of each four-byte slot from 12 to 40;
@@ -103,7 +103,7 @@ Partial Public Class Form1
         ' byte 228 of the record; bytes 205 to 244 are covered.
         For j = 0 To 3
             For i = 0 To 9
-                DataGridView1.Rows(i).Cells((j * 2 + 1)).Value = hex_j(205 + i + j * 10 + os)
+                DataGridView1.Rows(i).Cells(j * 2 + 1).Value = hex_j(205 + i + j * 10 + os)
 
 
             Next
@@ -142,7 +142,7 @@ Partial Public Class Form1
             ejqc(2) = hex_j(i + 2)
             ejqc(3) = hex_j(i + 3)
             If bkxx(0) = ejqc(0) And bkxx(1) = ejqc(1) And bkxx(2) = ejqc(2) And bkxx(3) = ejqc(3) Then
-                ComboBox2.SelectedIndex = (i - (NOC("1b40")) + 80) \ 80 - 1
+                ComboBox2.SelectedIndex = (i - NOC("1b40") + 80) \ 80 - 1
                 Exit For
             End If
         Next i
@@ -161,7 +161,7 @@ Partial Public Class Form1
             ejqc(2) = hex_j(i + 2)
             ejqc(3) = hex_j(i + 3)
             If bkxx(0) = ejqc(0) And bkxx(1) = ejqc(1) And bkxx(2) = ejqc(2) And bkxx(3) = ejqc(3) Then
-                ComboBox3.SelectedIndex = (i - (NOC("2e20")) + 32) \ 32 - 1
+                ComboBox3.SelectedIndex = (i - NOC("2e20") + 32) \ 32 - 1
                 Exit For
             End If
         Next i
@@ -202,7 +202,7 @@ Partial Public Class Form1
             ejqc(3) = hex_j(i + 3 + x4)
 
             If bkxx(0) = ejqc(0) And bkxx(1) = ejqc(1) And bkxx(2) = ejqc(2) And bkxx(3) = ejqc(3) Then
-                ComboBox5.SelectedIndex = (i - (NOC("33f0")) + 128) \ 128 - 1
+                ComboBox5.SelectedIndex = (i - NOC("33f0") + 128) \ 128 - 1
                 Exit For
             End If
         Next i
@@ -281,7 +281,7 @@ Partial Public Class Form1
         ' Reversing puts bit n at position n + 1; for character 3 the string becomes its first 3
         ' characters, the new bit, then positions 5 to 32.
         x6 = StrReverse(x6)
-        x6 = Mid(x6, 1, (ComboBox1.SelectedIndex)) & x5 & Mid(x6, (ComboBox1.SelectedIndex) + 2, 31 - ComboBox1.SelectedIndex)
+        x6 = Mid(x6, 1, ComboBox1.SelectedIndex) & x5 & Mid(x6, ComboBox1.SelectedIndex + 2, 31 - ComboBox1.SelectedIndex)
         x6 = StrReverse(x6)
         ' After reversing back, positions 25 to 32 are the low byte and go to 0x214C, while
         ' positions 1 to 8 go to 0x214F.
@@ -342,7 +342,7 @@ Partial Public Class Form1
             For i = 0 To 9
                 ' This mirrors the grid read in ComboBox1_SelectedIndexChanged with the same
                 ' layout, each cell giving one byte.
-                hex_j(205 + i + j * 10 + os) = DataGridView1.Rows(i).Cells((j * 2 + 1)).Value
+                hex_j(205 + i + j * 10 + os) = DataGridView1.Rows(i).Cells(j * 2 + 1).Value
             Next
         Next
 

@@ -104,7 +104,7 @@ Module readfile
 
         Dim sum As Long
         For i As Integer = 0 To UBound(hex_j)
-            sum = sum + (hex_j(i)) '16进制转10进制
+            sum = sum + hex_j(i) '16进制转10进制
         Next
 
         ReDim hex_xie(3)
