@@ -61,40 +61,40 @@ Partial Public Class Form1
         PictureBox1.Image = My.Resources.ResourceManager.GetObject("h" & CStr(ListBox2.SelectedIndex + 1).PadLeft(2, "0"))
 
         '----
-        Dim l_new As Integer
+        Dim os As Integer
 
         ' Each character's record is 44 bytes past the previous one, so index 2 adds 88 to every
         ' base offset below.
-        l_new = ListBox2.SelectedIndex * 44
+        os = ListBox2.SelectedIndex * 44
 
         ' Reloads the whole file on every selection, so the boxes show what is on disk and not
         ' edits that Button6 has not saved.
         If Not Save_read() Then Exit Sub
 
         '--
-        TextBox3.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1829") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1828") + l_new)).PadLeft(2, "0")) + 1
+        TextBox3.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1829") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1828") + os)).PadLeft(2, "0")) + 1
         ' Multi-byte fields are rebuilt with the higher address first, so the byte at the lower
         ' address is least significant. The level pair 1828/1829 is shown plus one, and this
         ' four-byte field joins 1824 to 1827 the same way.
-        TextBox14.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1827") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1826") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1825") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1824") + l_new)).PadLeft(2, "0"))
+        TextBox14.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1827") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1826") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1825") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1824") + os)).PadLeft(2, "0"))
 
         ' The eight two-byte stat fields start four bytes apart, from 1804 to 1820, and each is
         ' shown as high byte then low byte.
-        TextBox15.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1805") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1804") + l_new)).PadLeft(2, "0"))
-        TextBox16.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1809") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1808") + l_new)).PadLeft(2, "0"))
-        TextBox17.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("180d") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("180c") + l_new)).PadLeft(2, "0"))
-        TextBox18.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1811") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1810") + l_new)).PadLeft(2, "0"))
-        TextBox19.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1815") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1814") + l_new)).PadLeft(2, "0"))
-        TextBox20.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1819") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1818") + l_new)).PadLeft(2, "0"))
+        TextBox15.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1805") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1804") + os)).PadLeft(2, "0"))
+        TextBox16.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1809") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1808") + os)).PadLeft(2, "0"))
+        TextBox17.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("180d") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("180c") + os)).PadLeft(2, "0"))
+        TextBox18.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1811") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1810") + os)).PadLeft(2, "0"))
+        TextBox19.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1815") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1814") + os)).PadLeft(2, "0"))
+        TextBox20.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1819") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1818") + os)).PadLeft(2, "0"))
 
-        TextBox21.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("181d") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("181c") + l_new)).PadLeft(2, "0"))
-        TextBox22.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1821") + l_new)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1820") + l_new)).PadLeft(2, "0"))
+        TextBox21.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("181d") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("181c") + os)).PadLeft(2, "0"))
+        TextBox22.Text = readfile.NOC(Hex(readfile.hex_j(readfile.NOC("1821") + os)).PadLeft(2, "0") + Hex(readfile.hex_j(readfile.NOC("1820") + os)).PadLeft(2, "0"))
 
         '-----
-        Dim str5 As String = readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6"))).PadLeft(8, "0")
-        ' str5 puts byte 2dfc first and 2df6 last, so character 0 maps to position 56, the lowest
-        ' bit of 2df6. Character 9 maps to position 47, bit 1 of 2df7.
-        If Mid(str5, 56 - ListBox2.SelectedIndex, 1) = "1" Then
+        Dim unlock_bits As String = readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6"))).PadLeft(8, "0")
+        ' unlock_bits puts byte 2dfc first and 2df6 last, so character 0 maps to position 56, the
+        ' lowest bit of 2df6. Character 9 maps to position 47, bit 1 of 2df7.
+        If Mid(unlock_bits, 56 - ListBox2.SelectedIndex, 1) = "1" Then
             CheckBox3.Checked = True
         Else
             CheckBox3.Checked = False
@@ -126,75 +126,75 @@ Partial Public Class Form1
         ' value on disk. A save that cannot be read is not written.
         If Not Save_read() Then Exit Sub
         ' The same 44-byte stride as the read path, so writes land in the record that is shown.
-        Dim newint As Integer = ListBox2.SelectedIndex * 44
+        Dim os As Integer = ListBox2.SelectedIndex * 44
 
-        Dim checking As String
+        Dim unlock_bit As String
         If CheckBox3.Checked = True Then
-            checking = "1"
+            unlock_bit = "1"
         Else
-            checking = "0"
+            unlock_bit = "0"
         End If
 
-        Dim str5 As String = readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6"))).PadLeft(8, "0")
+        Dim unlock_bits As String = readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfc"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfb"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2dfa"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df9"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df8"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df7"))).PadLeft(8, "0") + readfile.DEC_to_BIN(readfile.hex_j(readfile.NOC("2df6"))).PadLeft(8, "0")
         ' After reversing, character n's bit sits at 1-based position n+1. The splice keeps n
         ' characters, inserts the flag and keeps the 55-n that follow, so the length stays 56.
-        str5 = StrReverse(str5)
-        str5 = Mid(str5, 1, ListBox2.SelectedIndex) + checking + Mid(str5, ListBox2.SelectedIndex + 2, 55 - ListBox2.SelectedIndex)
-        str5 = StrReverse(str5)
+        unlock_bits = StrReverse(unlock_bits)
+        unlock_bits = Mid(unlock_bits, 1, ListBox2.SelectedIndex) + unlock_bit + Mid(unlock_bits, ListBox2.SelectedIndex + 2, 55 - ListBox2.SelectedIndex)
+        unlock_bits = StrReverse(unlock_bits)
         '-----------
-        readfile.hex_j(readfile.NOC("2df6")) = readfile.BIN_to_DEC(Mid(str5, 49, 8))
+        readfile.hex_j(readfile.NOC("2df6")) = readfile.BIN_to_DEC(Mid(unlock_bits, 49, 8))
         ' Splits the 56-bit string back into eight-bit groups, with the last group going to 2df6,
         ' mirroring the order used to build it.
-        readfile.hex_j(readfile.NOC("2df7")) = readfile.BIN_to_DEC(Mid(str5, 41, 8))
-        readfile.hex_j(readfile.NOC("2df8")) = readfile.BIN_to_DEC(Mid(str5, 33, 8))
-        readfile.hex_j(readfile.NOC("2df9")) = readfile.BIN_to_DEC(Mid(str5, 25, 8))
-        readfile.hex_j(readfile.NOC("2dfa")) = readfile.BIN_to_DEC(Mid(str5, 17, 8))
-        readfile.hex_j(readfile.NOC("2dfb")) = readfile.BIN_to_DEC(Mid(str5, 9, 8))
-        readfile.hex_j(readfile.NOC("2dfc")) = readfile.BIN_to_DEC(Mid(str5, 1, 8))
+        readfile.hex_j(readfile.NOC("2df7")) = readfile.BIN_to_DEC(Mid(unlock_bits, 41, 8))
+        readfile.hex_j(readfile.NOC("2df8")) = readfile.BIN_to_DEC(Mid(unlock_bits, 33, 8))
+        readfile.hex_j(readfile.NOC("2df9")) = readfile.BIN_to_DEC(Mid(unlock_bits, 25, 8))
+        readfile.hex_j(readfile.NOC("2dfa")) = readfile.BIN_to_DEC(Mid(unlock_bits, 17, 8))
+        readfile.hex_j(readfile.NOC("2dfb")) = readfile.BIN_to_DEC(Mid(unlock_bits, 9, 8))
+        readfile.hex_j(readfile.NOC("2dfc")) = readfile.BIN_to_DEC(Mid(unlock_bits, 1, 8))
 
         '--------------------------------------------------------------------------------
         '任务
         '--
-        readfile.hex_j(readfile.NOC("1828") + newint) = readfile.NOC(Mid(Hex(Val(TextBox3.Text) - 1).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1828") + os) = readfile.NOC(Mid(Hex(Val(TextBox3.Text) - 1).PadLeft(4, "0"), 3, 2))
         ' Stores the shown level minus one. For 100, 99 becomes "0063", which gives low byte "63"
         ' at 1828 and high byte "00" at 1829. A value above 65535 gives more than four hex digits,
         ' and only the first four are split into the two bytes.
-        readfile.hex_j(readfile.NOC("1829") + newint) = readfile.NOC(Mid(Hex(Val(TextBox3.Text) - 1).PadLeft(4, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("1829") + os) = readfile.NOC(Mid(Hex(Val(TextBox3.Text) - 1).PadLeft(4, "0"), 1, 2))
         '--
-        readfile.hex_j(readfile.NOC("1824") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 7, 2))
+        readfile.hex_j(readfile.NOC("1824") + os) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 7, 2))
         ' The eight padded digits are split into four bytes, with the lowest at 1824.
-        readfile.hex_j(readfile.NOC("1825") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 5, 2))
-        readfile.hex_j(readfile.NOC("1826") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 3, 2))
-        readfile.hex_j(readfile.NOC("1827") + newint) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("1825") + os) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 5, 2))
+        readfile.hex_j(readfile.NOC("1826") + os) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1827") + os) = readfile.NOC(Mid(Hex(Val(TextBox14.Text)).PadLeft(8, "0"), 1, 2))
 
         ' Each stat box follows the same pattern: Val, four hex digits, low pair at the even
         ' offset and high pair at the one after it.
-        readfile.hex_j(readfile.NOC("1804") + newint) = readfile.NOC(Mid(Hex(Val(TextBox15.Text)).PadLeft(4, "0"), 3, 2))
-        readfile.hex_j(readfile.NOC("1805") + newint) = readfile.NOC(Mid(Hex(Val(TextBox15.Text)).PadLeft(4, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("1804") + os) = readfile.NOC(Mid(Hex(Val(TextBox15.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1805") + os) = readfile.NOC(Mid(Hex(Val(TextBox15.Text)).PadLeft(4, "0"), 1, 2))
         '-------------------------------------------------------------------------------------------
         '属性加点
 
-        readfile.hex_j(readfile.NOC("1808") + newint) = readfile.NOC(Mid(Hex(Val(TextBox16.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1808") + os) = readfile.NOC(Mid(Hex(Val(TextBox16.Text)).PadLeft(4, "0"), 3, 2))
         ' The same two-byte split as TextBox15, with each field four bytes after the previous one.
-        readfile.hex_j(readfile.NOC("1809") + newint) = readfile.NOC(Mid(Hex(Val(TextBox16.Text)).PadLeft(4, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("1809") + os) = readfile.NOC(Mid(Hex(Val(TextBox16.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("180c") + newint) = readfile.NOC(Mid(Hex(Val(TextBox17.Text)).PadLeft(4, "0"), 3, 2))
-        readfile.hex_j(readfile.NOC("180d") + newint) = readfile.NOC(Mid(Hex(Val(TextBox17.Text)).PadLeft(4, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("180c") + os) = readfile.NOC(Mid(Hex(Val(TextBox17.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("180d") + os) = readfile.NOC(Mid(Hex(Val(TextBox17.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("1810") + newint) = readfile.NOC(Mid(Hex(Val(TextBox18.Text)).PadLeft(4, "0"), 3, 2))
-        readfile.hex_j(readfile.NOC("1811") + newint) = readfile.NOC(Mid(Hex(Val(TextBox18.Text)).PadLeft(4, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("1810") + os) = readfile.NOC(Mid(Hex(Val(TextBox18.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1811") + os) = readfile.NOC(Mid(Hex(Val(TextBox18.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("1814") + newint) = readfile.NOC(Mid(Hex(Val(TextBox19.Text)).PadLeft(4, "0"), 3, 2))
-        readfile.hex_j(readfile.NOC("1815") + newint) = readfile.NOC(Mid(Hex(Val(TextBox19.Text)).PadLeft(4, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("1814") + os) = readfile.NOC(Mid(Hex(Val(TextBox19.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1815") + os) = readfile.NOC(Mid(Hex(Val(TextBox19.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("1818") + newint) = readfile.NOC(Mid(Hex(Val(TextBox20.Text)).PadLeft(4, "0"), 3, 2))
-        readfile.hex_j(readfile.NOC("1819") + newint) = readfile.NOC(Mid(Hex(Val(TextBox20.Text)).PadLeft(4, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("1818") + os) = readfile.NOC(Mid(Hex(Val(TextBox20.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1819") + os) = readfile.NOC(Mid(Hex(Val(TextBox20.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("181c") + newint) = readfile.NOC(Mid(Hex(Val(TextBox21.Text)).PadLeft(4, "0"), 3, 2))
-        readfile.hex_j(readfile.NOC("181d") + newint) = readfile.NOC(Mid(Hex(Val(TextBox21.Text)).PadLeft(4, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("181c") + os) = readfile.NOC(Mid(Hex(Val(TextBox21.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("181d") + os) = readfile.NOC(Mid(Hex(Val(TextBox21.Text)).PadLeft(4, "0"), 1, 2))
 
-        readfile.hex_j(readfile.NOC("1820") + newint) = readfile.NOC(Mid(Hex(Val(TextBox22.Text)).PadLeft(4, "0"), 3, 2))
-        readfile.hex_j(readfile.NOC("1821") + newint) = readfile.NOC(Mid(Hex(Val(TextBox22.Text)).PadLeft(4, "0"), 1, 2))
+        readfile.hex_j(readfile.NOC("1820") + os) = readfile.NOC(Mid(Hex(Val(TextBox22.Text)).PadLeft(4, "0"), 3, 2))
+        readfile.hex_j(readfile.NOC("1821") + os) = readfile.NOC(Mid(Hex(Val(TextBox22.Text)).PadLeft(4, "0"), 1, 2))
         '-------------------------------------------------------------------------------------------
 
         readfile.hex_j(readfile.NOC("2e12")) = ComboBox19.SelectedIndex
