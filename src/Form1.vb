@@ -60,7 +60,7 @@ Partial Public Class Form1
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         On Error Resume Next
         Dim i As Long, j As Integer, ejqc(), bkxx() As Byte, os As Integer
-        Dim x3, x4 As Integer, x5 As String
+        Dim x3, x4 As Integer, flag_bits As String
 
         ' Each character owns a 236-byte block in the save, so character 3 starts at byte 708;
         ' every small offset below is relative to that start.
@@ -112,8 +112,8 @@ Partial Public Class Form1
         ' The 32-bit flag word at 0x214C is shared by all characters, not offset by os; it is
         ' spelled most significant bit first, so string position 32 is bit 0 and position 32 - n
         ' is character n's bit.
-        x5 = DEC_to_BIN(hex_j(NOC("214f"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214e"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214d"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214c"))).PadLeft(8, "0")
-        If Mid(x5, 32 - ComboBox1.SelectedIndex, 1) = "1" Then
+        flag_bits = DEC_to_BIN(hex_j(NOC("214f"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214e"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214d"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214c"))).PadLeft(8, "0")
+        If Mid(flag_bits, 32 - ComboBox1.SelectedIndex, 1) = "1" Then
             CheckBox1.Checked = True
         Else
             CheckBox1.Checked = False
@@ -266,29 +266,29 @@ Partial Public Class Form1
         ' With no character chosen there is no record to write.
         If ComboBox1.SelectedIndex < 0 Then Exit Sub
         If Not Save_read() Then Exit Sub
-        Dim j, x3, x4 As Integer, x5, x6 As String
+        Dim j, x3, x4 As Integer, flag_bit, flag_bits As String
         Dim i, ko, os As Long
         Dim re As System.Media.SoundPlayer
 
         os = ComboBox1.SelectedIndex * 236 '分歧选择
 
         If CheckBox1.Checked = True Then
-            x5 = "1"
+            flag_bit = "1"
         Else
-            x5 = "0"
+            flag_bit = "0"
         End If
-        x6 = DEC_to_BIN(hex_j(NOC("214f"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214e"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214d"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214c"))).PadLeft(8, "0")
+        flag_bits = DEC_to_BIN(hex_j(NOC("214f"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214e"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214d"))).PadLeft(8, "0") & DEC_to_BIN(hex_j(NOC("214c"))).PadLeft(8, "0")
         ' Reversing puts bit n at position n + 1; for character 3 the string becomes its first 3
         ' characters, the new bit, then positions 5 to 32.
-        x6 = StrReverse(x6)
-        x6 = Mid(x6, 1, ComboBox1.SelectedIndex) & x5 & Mid(x6, ComboBox1.SelectedIndex + 2, 31 - ComboBox1.SelectedIndex)
-        x6 = StrReverse(x6)
+        flag_bits = StrReverse(flag_bits)
+        flag_bits = Mid(flag_bits, 1, ComboBox1.SelectedIndex) & flag_bit & Mid(flag_bits, ComboBox1.SelectedIndex + 2, 31 - ComboBox1.SelectedIndex)
+        flag_bits = StrReverse(flag_bits)
         ' After reversing back, positions 25 to 32 are the low byte and go to 0x214C, while
         ' positions 1 to 8 go to 0x214F.
-        hex_j(NOC("214c")) = BIN_to_DEC(Mid(x6, 25, 8))
-        hex_j(NOC("214d")) = BIN_to_DEC(Mid(x6, 17, 8))
-        hex_j(NOC("214e")) = BIN_to_DEC(Mid(x6, 9, 8))
-        hex_j(NOC("214f")) = BIN_to_DEC(Mid(x6, 1, 8))
+        hex_j(NOC("214c")) = BIN_to_DEC(Mid(flag_bits, 25, 8))
+        hex_j(NOC("214d")) = BIN_to_DEC(Mid(flag_bits, 17, 8))
+        hex_j(NOC("214e")) = BIN_to_DEC(Mid(flag_bits, 9, 8))
+        hex_j(NOC("214f")) = BIN_to_DEC(Mid(flag_bits, 1, 8))
 
 
         ' Values are split low byte first: 260 becomes 259 after the minus one, which is hex
