@@ -60,7 +60,7 @@ Partial Public Class Form1
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         On Error Resume Next
         Dim i As Long, j As Integer, ejqc(), bkxx() As Byte, os As Integer
-        Dim x3, x4 As Integer, flag_bits As String
+        Dim game_shift, bak_shift As Integer, flag_bits As String
 
         ' Each character owns a 236-byte block in the save, so character 3 starts at byte 708;
         ' every small offset below is relative to that start.
@@ -168,38 +168,38 @@ Partial Public Class Form1
 
         File_read2(0, game_path & "\linkdata\LINKDATA_BNS_TWN.IDX") '获得物品
         ' Item entries are 128 bytes apart but shift by a further 64, 128 or 192 bytes from
-        ' character 6, 12 and 23 on, and x3 stays 0 below 6; character 12 reads from 0x33F0 + 1536
-        ' + 128 = 0x3A70.
+        ' character 6, 12 and 23 on, and game_shift stays 0 below 6; character 12 reads from 0x33F0
+        ' + 1536 + 128 = 0x3A70.
         Select Case ComboBox1.SelectedIndex
             Case Is >= 23
-                x3 = 192
+                game_shift = 192
             Case Is >= 12
-                x3 = 128
+                game_shift = 128
             Case Is >= 6
-                x3 = 64
+                game_shift = 64
         End Select
-        bkxx(0) = hex_j(NOC("33f0") + (ComboBox1.SelectedIndex * 128) + x3)
-        bkxx(1) = hex_j(NOC("33f1") + (ComboBox1.SelectedIndex * 128) + x3)
-        bkxx(2) = hex_j(NOC("33f2") + (ComboBox1.SelectedIndex * 128) + x3)
-        bkxx(3) = hex_j(NOC("33f3") + (ComboBox1.SelectedIndex * 128) + x3)
+        bkxx(0) = hex_j(NOC("33f0") + (ComboBox1.SelectedIndex * 128) + game_shift)
+        bkxx(1) = hex_j(NOC("33f1") + (ComboBox1.SelectedIndex * 128) + game_shift)
+        bkxx(2) = hex_j(NOC("33f2") + (ComboBox1.SelectedIndex * 128) + game_shift)
+        bkxx(3) = hex_j(NOC("33f3") + (ComboBox1.SelectedIndex * 128) + game_shift)
         File_read2(0, app_path & "bak.IDX")
 
         For i = NOC("33f0") To NOC("41F0") Step 128
             ' Entry number plus one is tested against 24, 13 and 7, giving the same shifts as
-            ' above for entries 23, 12 and 6; x4 keeps its value between passes and only ever
-            ' steps up as i rises.
+            ' above for entries 23, 12 and 6; bak_shift keeps its value between passes and only
+            ' ever steps up as i rises.
             Select Case (i - NOC("33f0") + 128) \ 128
                 Case Is >= 24
-                    x4 = 192
+                    bak_shift = 192
                 Case Is >= 13
-                    x4 = 128
+                    bak_shift = 128
                 Case Is >= 7
-                    x4 = 64
+                    bak_shift = 64
             End Select
-            ejqc(0) = hex_j(i + x4)
-            ejqc(1) = hex_j(i + 1 + x4)
-            ejqc(2) = hex_j(i + 2 + x4)
-            ejqc(3) = hex_j(i + 3 + x4)
+            ejqc(0) = hex_j(i + bak_shift)
+            ejqc(1) = hex_j(i + 1 + bak_shift)
+            ejqc(2) = hex_j(i + 2 + bak_shift)
+            ejqc(3) = hex_j(i + 3 + bak_shift)
 
             If bkxx(0) = ejqc(0) And bkxx(1) = ejqc(1) And bkxx(2) = ejqc(2) And bkxx(3) = ejqc(3) Then
                 ComboBox5.SelectedIndex = (i - NOC("33f0") + 128) \ 128 - 1
@@ -266,7 +266,7 @@ Partial Public Class Form1
         ' With no character chosen there is no record to write.
         If ComboBox1.SelectedIndex < 0 Then Exit Sub
         If Not Save_read() Then Exit Sub
-        Dim j, x3, x4 As Integer, flag_bit, flag_bits As String
+        Dim j, bak_shift, game_shift As Integer, flag_bit, flag_bits As String
         Dim i, ko, os As Long
         Dim re As System.Media.SoundPlayer
 
@@ -404,27 +404,27 @@ Partial Public Class Form1
             ' This sets the shift for the source entry picked in ComboBox5: 64, 128 or 192 bytes
             ' from entry 6, 12 and 23 on, and 0 below 6.
             Case Is >= 23
-                x3 = 192
+                bak_shift = 192
             Case Is >= 12
-                x3 = 128
+                bak_shift = 128
             Case Is >= 6
-                x3 = 64
+                bak_shift = 64
         End Select
 
         ' The same shift is applied to the destination slot of the selected character.
         Select Case ComboBox1.SelectedIndex
             Case Is >= 23
-                x4 = 192
+                game_shift = 192
             Case Is >= 12
-                x4 = 128
+                game_shift = 128
             Case Is >= 6
-                x4 = 64
+                game_shift = 64
         End Select
 
         ' For example, entry 12 copies 128 bytes from 0x33F0 + 1536 + 128 = 0x3A70 of bak.IDX.
-        File_read(NOC("33f0") + (ComboBox5.SelectedIndex * 128) + x3, 128, app_path & "bak.IDX")
+        File_read(NOC("33f0") + (ComboBox5.SelectedIndex * 128) + bak_shift, 128, app_path & "bak.IDX")
         hex_xie = hex_j
-        File_Write(NOC("33f0") + (ComboBox1.SelectedIndex * 128) + x4, 128, game_path & "\linkdata\LINKDATA_BNS_TWN.IDX")
+        File_Write(NOC("33f0") + (ComboBox1.SelectedIndex * 128) + game_shift, 128, game_path & "\linkdata\LINKDATA_BNS_TWN.IDX")
 
         ' The click plays only after every write has returned without an exception.
         re.SoundLocation = (app_path & "sound\click.wav")
