@@ -349,7 +349,6 @@ Partial Public Class Form1
         ' Unit entries are 19 bytes each, running from 0x34 to 0x46 inside the character record,
         ' so unit 2 begins at 0x34 + 38 = 0x5A.
         ko = ComboBox6.SelectedIndex * 19 '单元数据
-        os = ComboBox1.SelectedIndex * 236
 
         ' ComboBox7 choice 28 stores 0x7F; any other choice packs two selections into one byte as
         ' ComboBox7 index times 4 plus ComboBox8 index, so 5 and 2 give 22.
