@@ -398,7 +398,7 @@ Partial Public Class Form1
         File_Write(NOC("2e20") + (ComboBox1.SelectedIndex * 32), 32, game_path & "\linkdata\LINKDATA_BNS_TWN.IDX")
 
         '获得物品
-        '2=64 3=128 4=190
+        '2=64 3=128 4=192
         Select Case ComboBox5.SelectedIndex
             ' This sets the shift for the source entry picked in ComboBox5: 64, 128 or 192 bytes
             ' from entry 6, 12 and 23 on, and 0 below 6.
